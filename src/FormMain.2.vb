@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
@@ -7,6 +8,7 @@ Partial Public Class FormMain
     ''' The Windows Forms designer regenerates this region, so hand edits made here can be
     ''' overwritten the next time the form is saved in the designer.
     ''' </summary>
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents PanelVisitenkarte As System.Windows.Forms.Panel
     Friend WithEvents PanelUnten As System.Windows.Forms.Panel

@@ -29,6 +29,7 @@ Partial Public Class FormMain
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents TrackBarFarbverschiebung As System.Windows.Forms.TrackBar
     Friend WithEvents Label12 As System.Windows.Forms.Label
+    Private anzahlMusterbuttons As Integer
 
     '##################################################################
     '# Die Paint-Prozedur für den Musterpanel (Vorderseite) bilden

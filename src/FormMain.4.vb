@@ -1,6 +1,8 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
+    Private x_diff, y_diff, x_merken, y_merken As Integer
+
     Private Sub ButtonSchriftart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSchriftart.Click
 
         ' FormSchrift is shared by both font buttons, so every field is loaded from this font's
@@ -42,12 +44,12 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.Save()
     End Sub
 
 
-    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         init()
 
@@ -71,8 +73,8 @@ Partial Public Class FormMain
         prg.vollversion = False
         ' The licence is checked only when an invoice number is stored, and otherwise the program
         ' stays in shareware mode.
-        If Not setting.Rechnungsnummer = "" Then
-            If prg.Lizenz(setting.Rechnungsnummer, setting.Key, setting.Code) Then
+        If Not My.Settings.Rechnungsnummer = "" Then
+            If prg.Lizenz(My.Settings.Rechnungsnummer, My.Settings.Key, My.Settings.Code) Then
                 prg.vollversion = True
                 prg.freischalten()
             End If

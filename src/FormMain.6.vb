@@ -29,7 +29,7 @@ Partial Public Class FormMain
     ' ====================================================================
     ' Hauptfenster vergrößern/verkleinern --> Objekte neu positionieren
     ' --------------------------------------------------------------------
-    Private Sub FormMain_Resize(sender As Object, e As System.EventArgs)
+    Private Sub FormMain_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
         ' Refresh repaints at once rather than queueing it.
         PanelMusterBild.Refresh()
         PanelMusterSchnitt.Refresh()
