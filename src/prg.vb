@@ -22,7 +22,7 @@ Module prg
     ' Muster (kleine Bilder) und Schnitte aus dem Ordner Muster neben dem Programm laden
     ' --------------------------------------------------------------------
     Public Sub init()
-        PfadMuster = IO.Path.Combine(My.Application.Info.DirectoryPath, "Muster") & IO.Path.DirectorySeparatorChar
+        PfadMuster = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Muster") & IO.Path.DirectorySeparatorChar
         Muster = ladeReihe("SF_MusterKlein")
         Schnitt = ladeReihe("SF_Schnitt")
     End Sub
