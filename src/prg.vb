@@ -68,9 +68,8 @@ Module prg
         Using g As Graphics = kartenGrafik(BmpBack)
             zeichneHintergrund(g, SizeF.Empty)
         End Using
-        BmpText = neueBitmap(My.Settings.Breite, My.Settings.Höhe)
+        BmpText = BmpBack.Clone()
         Using g As Graphics = kartenGrafik(BmpText)
-            g.DrawImage(BmpBack, 0, 0)
             zeichneInhalt(g, verschieben)
         End Using
 
