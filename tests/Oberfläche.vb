@@ -108,6 +108,19 @@ Friend Module Oberfläche
                  End Sub)
     End Sub
 
+    ' Wie viele Pixel der Vorschau in r (mm der Karte) die Bedingung erfüllen
+    Public Function Zähle(ByVal r As RectangleF, ByVal prüfe As Func(Of Color, Boolean)) As Integer
+        Return Auf(Function()
+                       Dim n As Integer = 0
+                       For x As Integer = Math.Max(0, r.Left * prg.mmX * prg.Zoom) To Math.Min(prg.BmpText.Width - 1, r.Right * prg.mmX * prg.Zoom)
+                           For y As Integer = Math.Max(0, r.Top * prg.mmY * prg.Zoom) To Math.Min(prg.BmpText.Height - 1, r.Bottom * prg.mmY * prg.Zoom)
+                               If prüfe(prg.BmpText.GetPixel(x, y)) Then n += 1
+                           Next
+                       Next
+                       Return n
+                   End Function)
+    End Function
+
     ' Farbe der Vorschau an einer Stelle der Karte (in mm)
     Public Function Punkt(ByVal x As Single, ByVal y As Single) As Color
         Return Auf(Function() prg.BmpText.GetPixel(CInt(x * prg.mmX * prg.Zoom), CInt(y * prg.mmY * prg.Zoom)))

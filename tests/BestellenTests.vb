@@ -1,0 +1,64 @@
+' Bestellen mit Key (die Lizenzprüfung lehnt ab) und Info
+<Collection("Oberfläche")>
+Public Class BestellenTests
+
+    <Fact>
+    Public Sub Ein_Key_wird_abgelehnt_und_das_Programm_bleibt_Shareware()
+        Dim f As FormMain = Neu()
+        Dim meldung As String = Nothing
+        Auf(Sub()
+                Antworte(Of FormBestellen)(Sub(d)
+                                               Assert.Contains("9.90", d.LabelProgramm.Text)
+                                               d.TextBoxRechnungsnummer.Text = "R-2026-1"
+                                               d.TextBoxKey.Text = "ABCD-EFGH"
+                                               AntworteMeldung(Sub(t) meldung = t)
+                                               d.ButtonOK.PerformClick()
+                                               d.ButtonAbbrechen.PerformClick()
+                                           End Sub)
+                f.ButtonBestellen.PerformClick()
+            End Sub)
+        Assert.Equal("The key is not valid.", meldung)
+        Assert.Equal("R-2026-1", Einstellungen.Rechnungsnummer)
+        Assert.False(prg.vollversion)
+        Assert.EndsWith("(Shareware)", Auf(Function() f.Text))
+
+        Auf(Sub() f.BeendenToolStripMenuItem.PerformClick())
+        Assert.True(Beendet())
+        f = Start()
+        Assert.Equal("R-2026-1", Einstellungen.Rechnungsnummer)
+        Assert.EndsWith("(Shareware)", Auf(Function() f.Text))
+        Assert.True(Auf(Function() f.ButtonBestellen.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Ohne_Rechnungsnummer_kommt_eine_Meldung()
+        Dim f As FormMain = Neu()
+        Dim meldung As String = Nothing
+        Auf(Sub()
+                Antworte(Of FormBestellen)(Sub(d)
+                                               d.TextBoxKey.Text = "ABCD-EFGH"
+                                               AntworteMeldung(Sub(t) meldung = t)
+                                               d.ButtonOK.PerformClick()
+                                               d.ButtonAbbrechen.PerformClick()
+                                           End Sub)
+                f.ButtonBestellen.PerformClick()
+            End Sub)
+        Assert.Equal("Please enter the invoice number.", meldung)
+        Assert.Equal("", Einstellungen.Key)
+    End Sub
+
+    <Fact>
+    Public Sub Info_zeigt_Version_und_Shareware()
+        Dim f As FormMain = Neu()
+        Dim texte As String = Nothing
+        Auf(Sub()
+                Antworte(Of FormInfo)(Sub(d)
+                                          texte = d.LabelProgramm.Text & " / " & d.LabelStatus.Text
+                                          d.ButtonOK.PerformClick()
+                                      End Sub)
+                f.InfoToolStripMenuItem.PerformClick()
+            End Sub)
+        Assert.Equal("SYDENOR-Business Card  Version 11.00 / Shareware", texte)
+    End Sub
+
+End Class
