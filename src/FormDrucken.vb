@@ -42,9 +42,9 @@ Public Class FormDrucken
     ' --------------------------------------------------------------------
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim s = My.Settings, g As Graphics = e.Graphics
-        ' Welt-Einheit Millimeter
-        g.PageUnit = GraphicsUnit.Pixel
-        g.ScaleTransform(g.DpiX / 25.4F, g.DpiY / 25.4F)
+        ' Welt-Einheit Millimeter (Display ist 1/100 Zoll)
+        g.PageUnit = GraphicsUnit.Display
+        g.ScaleTransform(100 / 25.4F, 100 / 25.4F)
         Dim x0 As Single = s.SeiteRandLinks, y0 As Single = s.SeiteRandOben
         ' Auf Papier beginnt der Drucker am Rand, den er nicht bedrucken kann
         If Not prg.vorschau Then
@@ -73,17 +73,17 @@ Public Class FormDrucken
             End Using
         End If
 
-        For sp As Integer = 0 To spalten - 1
-            For ze As Integer = 0 To zeilen - 1
-                Dim zustand As Drawing2D.GraphicsState = g.Save()
-                g.TranslateTransform(x0 + sp * schrittX, y0 + ze * schrittY)
-                prg.zeichneKarte(g, New SizeF(s.ÜberdruckX, s.ÜberdruckY))
-                g.Restore(zustand)
+        ' Eine Karte mit 12 Pixeln je mm (gut 300 dpi), so oft sie passt
+        Using karte As Bitmap = prg.Kartenbild(12, New SizeF(s.ÜberdruckX, s.ÜberdruckY))
+            For sp As Integer = 0 To spalten - 1
+                For ze As Integer = 0 To zeilen - 1
+                    g.DrawImage(karte, x0 + sp * schrittX - s.ÜberdruckX, y0 + ze * schrittY - s.ÜberdruckY, s.Breite + 2 * s.ÜberdruckX, s.Höhe + 2 * s.ÜberdruckY)
+                Next
             Next
-        Next
+        End Using
 
         If Not prg.vollversion Then
-            Using schrift As New Font("Arial", 10)
+            Using schrift As New Font(FontFamily.GenericSansSerif, 10)
                 prg.schreibeText(g, "Shareware - " & s.Programmname, schrift, Brushes.Gray, x0, y0 + zeilen * schrittY)
             End Using
         End If

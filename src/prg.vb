@@ -102,18 +102,24 @@ Module prg
         g.PageUnit = GraphicsUnit.Pixel
         g.ScaleTransform(mmX * Zoom, mmY * Zoom)
         g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-        g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         Return g
     End Function
 
     ' ====================================================================
-    ' Die ganze Karte in Millimetern (Welt-Einheiten von g) ab dem Ursprung zeichnen, in jeder Auflösung.
-    ' rand: wie weit der Hintergrund über die Karte hinaus reicht (Überdruck)
+    ' Die ganze Karte als Bild mit pxProMm Pixeln je mm, in jeder Auflösung; der Hintergrund reicht
+    ' rand mm über die Karte hinaus (Überdruck). Der Druck setzt dieses Bild auf die Seite.
     ' --------------------------------------------------------------------
-    Public Sub zeichneKarte(ByVal g As Graphics, ByVal rand As SizeF)
-        zeichneHintergrund(g, rand)
-        zeichneInhalt(g, 0)
-    End Sub
+    Public Function Kartenbild(ByVal pxProMm As Single, ByVal rand As SizeF) As Bitmap
+        Dim bmp As New Bitmap(CInt((My.Settings.Breite + 2 * rand.Width) * pxProMm), CInt((My.Settings.Höhe + 2 * rand.Height) * pxProMm))
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+            g.ScaleTransform(pxProMm, pxProMm)
+            g.TranslateTransform(rand.Width, rand.Height)
+            zeichneHintergrund(g, rand)
+            zeichneInhalt(g, 0)
+        End Using
+        Return bmp
+    End Function
 
     Private Sub zeichneHintergrund(ByVal g As Graphics, ByVal rand As SizeF)
         Dim s = My.Settings
@@ -313,10 +319,13 @@ Module prg
         Next
     End Sub
 
-    ' Text in mm zeichnen: die Schrift in Welt-Einheiten, damit sie mit der Grafik skaliert
+    ' Text als Umriss in mm zeichnen, so steht er in jeder Grafik richtig (auch im Druck). Der Umriss
+    ' entsteht hundertfach vergrößert, damit die Abstände der Zeichen genau bleiben.
     Public Sub schreibeText(ByVal g As Graphics, ByVal text As String, ByVal fnt As Font, ByVal br As Brush, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(fnt.FontFamily, fnt.SizeInPoints * 25.4F / 72, fnt.Style, GraphicsUnit.World)
-            g.DrawString(text, f, br, x, y)
+        Using pfad As New Drawing2D.GraphicsPath, m As New Drawing2D.Matrix(0.01F, 0, 0, 0.01F, x, y)
+            pfad.AddString(text, fnt.FontFamily, fnt.Style, fnt.SizeInPoints * 2540 / 72, New PointF(0, 0), StringFormat.GenericDefault)
+            pfad.Transform(m)
+            g.FillPath(br, pfad)
         End Using
     End Sub
 
