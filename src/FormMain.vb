@@ -850,7 +850,7 @@ Partial Public Class FormMain
         Me.LinkLabelMusterladen.TabIndex = 3
         Me.LinkLabelMusterladen.TabStop = True
         Me.LinkLabelMusterladen.Text = "Download more Backgroundimages"
-        Me.LinkLabelMusterladen.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.LinkLabelMusterladen.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.ToolTip1.SetToolTip(Me.LinkLabelMusterladen, "Hier können Sie vom Internet Hintergrundmuster nachladen")
         Me.LinkLabelMusterladen.Visible = False
         '
