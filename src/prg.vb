@@ -74,20 +74,28 @@ Module prg
         End Using
 
         If verschieben = 1 Or verschieben = 2 Then
-            bmpverschieben = neueBitmap(My.Settings.Breite, My.Settings.Höhe)
-            Using g As Graphics = kartenGrafik(bmpverschieben)
-                zeichneElement(g, verschieben)
-            End Using
+            bmpverschieben = Verschiebebild(New RectangleF(0, 0, My.Settings.Breite, My.Settings.Höhe))
         ElseIf verschieben = 3 Then
-            bmpverschieben = neueBitmap(recBild.Width, recBild.Height)
-            Using g As Graphics = kartenGrafik(bmpverschieben)
-                g.TranslateTransform(-recBild.X, -recBild.Y)
-                zeichneElement(g, 3)
-            End Using
+            bmpverschieben = Verschiebebild(recBild)
         End If
 
         FormMain.PictureBox1.Refresh()
     End Sub
+
+    ' Das gegriffene Element allein, im Ausschnitt r der Karte. PictureBox1_Paint zeichnet es in mm
+    ' in natürlicher Größe; mit einem Pixel je mm des Bildschirms (25,4 dpi) steht es unter Mono,
+    ' das die Auflösung eines Bildes übergeht, wie unter Windows richtig.
+    Private Function Verschiebebild(ByVal r As RectangleF) As Bitmap
+        Dim bmp As New Bitmap(Math.Max(1, CInt(r.Width * Zoom)), Math.Max(1, CInt(r.Height * Zoom)))
+        bmp.SetResolution(25.4F, 25.4F)
+        Using g As Graphics = Graphics.FromImage(bmp)
+            g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+            g.ScaleTransform(Zoom, Zoom)
+            g.TranslateTransform(-r.X, -r.Y)
+            zeichneElement(g, verschieben)
+        End Using
+        Return bmp
+    End Function
 
     ' Eine Bitmap für breite x höhe mm in der Größe der Vorschau, mit der Auflösung des Bildschirms
     Private Function neueBitmap(ByVal breite As Single, ByVal höhe As Single) As Bitmap
