@@ -2,21 +2,27 @@
 <Collection("Oberfläche")>
 Public Class BestellenTests
 
-    <Fact>
-    Public Sub Ein_Key_wird_abgelehnt_und_das_Programm_bleibt_Shareware()
-        Dim f As FormMain = Neu()
+    ' Bestellen über den Knopf: Rechnungsnummer und Key eintragen, OK; gibt die Meldung zurück
+    Private Function Bestellen(ByVal f As FormMain, ByVal rechnung As String, ByVal key As String) As String
         Dim meldung As String = Nothing
         Auf(Sub()
                 Antworte(Of FormBestellen)(Sub(d)
                                                Assert.Contains("9.90", d.LabelProgramm.Text)
-                                               d.TextBoxRechnungsnummer.Text = "R-2026-1"
-                                               d.TextBoxKey.Text = "ABCD-EFGH"
+                                               d.TextBoxRechnungsnummer.Text = rechnung
+                                               d.TextBoxKey.Text = key
                                                AntworteMeldung(Sub(t) meldung = t)
                                                d.ButtonOK.PerformClick()
                                                d.ButtonAbbrechen.PerformClick()
                                            End Sub)
                 f.ButtonBestellen.PerformClick()
             End Sub)
+        Return meldung
+    End Function
+
+    <Fact>
+    Public Sub Ein_Key_wird_abgelehnt_und_das_Programm_bleibt_Shareware()
+        Dim f As FormMain = Neu()
+        Dim meldung As String = Bestellen(f, "R-2026-1", "ABCD-EFGH")
         Assert.Equal("The key is not valid.", meldung)
         Assert.Equal("R-2026-1", Einstellungen.Rechnungsnummer)
         Assert.False(prg.vollversion)
@@ -32,17 +38,7 @@ Public Class BestellenTests
 
     <Fact>
     Public Sub Ohne_Rechnungsnummer_kommt_eine_Meldung()
-        Dim f As FormMain = Neu()
-        Dim meldung As String = Nothing
-        Auf(Sub()
-                Antworte(Of FormBestellen)(Sub(d)
-                                               d.TextBoxKey.Text = "ABCD-EFGH"
-                                               AntworteMeldung(Sub(t) meldung = t)
-                                               d.ButtonOK.PerformClick()
-                                               d.ButtonAbbrechen.PerformClick()
-                                           End Sub)
-                f.ButtonBestellen.PerformClick()
-            End Sub)
+        Dim meldung As String = Bestellen(Neu(), "", "ABCD-EFGH")
         Assert.Equal("Please enter the invoice number.", meldung)
         Assert.Equal("", Einstellungen.Key)
     End Sub
