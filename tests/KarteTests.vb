@@ -88,7 +88,8 @@ Public Class KarteTests
                 Assert.Equal(3, Einstellungen.MusterSchnitt)
                 f.ButtonSchnittZurück.PerformClick()
                 Assert.Equal(2, Einstellungen.MusterSchnitt)
-                ' die Kachel links neben der Mitte
+                ' die Kachel links neben der Mitte (wie sie der Benutzer gezeichnet sieht)
+                f.PanelMusterBild.Refresh()
                 Dim mitte As Integer = f.PanelUnten.Width \ 2
                 f.TrackBarHelligkeit.Value = 5
                 Ereignis(f.PanelMusterBild, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, mitte - 75, 40, 0))
@@ -109,11 +110,14 @@ Public Class KarteTests
                 f.ButtonSchnittZurück.Focus()
                 Ereignis(f.ButtonSchnittZurück, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
             End Sub)
-        Thread.Sleep(1300)
-        Auf(Sub() Ereignis(f.ButtonSchnittZurück, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
-        Assert.Equal(1, Einstellungen.MusterSchnitt)
+        Thread.Sleep(2600)
+        Auf(Sub()
+                Ereignis(f.ButtonSchnittZurück, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                Assert.Equal(0, Einstellungen.MusterSchnitt)
+                Einstellungen.MusterSchnitt = 3
+            End Sub)
         Thread.Sleep(700)
-        Assert.Equal(1, Einstellungen.MusterSchnitt)
+        Assert.Equal(3, Einstellungen.MusterSchnitt)
     End Sub
 
     ' Schnitt 0 links schwarz, rechts weiß: das Muster (Grau 128) nur links, rechts der Hintergrund
