@@ -78,7 +78,6 @@ Friend Module Oberfläche
                                  For Each f As Form In Application.OpenForms
                                      If f.Visible AndAlso erkennen(f) Then gefunden = f
                                  Next
-                                 Console.Error.WriteLine("TICK " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType().Name & ":" & x.Visible)))
                                  If gefunden Is Nothing Then Return
                                  uhr.Dispose()
                                  antwort(gefunden)

@@ -60,11 +60,20 @@ Public Class StartTests
     Public Sub Beenden_speichert_die_Einstellungen_für_den_nächsten_Start()
         Dim f As FormMain = Neu()
         Auf(Sub()
+                ' Wie beim ersten Start: ohne Datei der Einstellungen (Mono legt sie unter dem Namen der Tests ab)
+                For Each datei As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories)
+                    If datei.Contains("SFBusinessCard.Tests") Then File.Delete(datei)
+                Next
+                Einstellungen.Reload()
                 Einstellungen.Ort = "Bonn"
                 f.BeendenToolStripMenuItem.PerformClick()
             End Sub)
         Assert.True(Beendet())
-        Assert.Equal("Bonn", New SF_BusinessCard.My.MySettings().Ort)
+        Dim gespeichert As New SF_BusinessCard.My.MySettings()
+        Assert.Equal("Bonn", gespeichert.Ort)
+        Assert.Equal("11.00", gespeichert.Programmversion)
+        Assert.Equal("Company", gespeichert.Firma)
+        Assert.Equal(Color.White, gespeichert.Hintergrundfarbe)
         f = Start()
         Assert.Equal("Bonn", Auf(Function() f.TextBoxOrt.Text))
     End Sub

@@ -13,6 +13,13 @@ Namespace My
             Next
         End Sub
 
+        ' Unter Mono schreibt Save nur die in diesem Lauf zugewiesenen Einstellungen, alle anderen leer.
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each p As System.Configuration.SettingsProperty In Me.Properties
+                If p.Attributes.Contains(GetType(System.Configuration.UserScopedSettingAttribute)) Then Me(p.Name) = Me(p.Name)
+            Next
+        End Sub
+
     End Class
 
 End Namespace
