@@ -14,7 +14,7 @@ Partial Class FormInfo
         Me.LabelProgramm.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold)
         Me.LabelProgramm.Location = New System.Drawing.Point(12, 16)
         Me.LabelProgramm.Name = "LabelProgramm"
-        Me.LabelProgramm.Size = New System.Drawing.Size(276, 24)
+        Me.LabelProgramm.Size = New System.Drawing.Size(356, 24)
         '
         'LabelStatus
         '
@@ -25,7 +25,7 @@ Partial Class FormInfo
         'ButtonOK
         '
         Me.ButtonOK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.ButtonOK.Location = New System.Drawing.Point(213, 76)
+        Me.ButtonOK.Location = New System.Drawing.Point(293, 76)
         Me.ButtonOK.Name = "ButtonOK"
         Me.ButtonOK.Size = New System.Drawing.Size(75, 24)
         Me.ButtonOK.TabIndex = 0
@@ -35,7 +35,7 @@ Partial Class FormInfo
         '
         Me.AcceptButton = Me.ButtonOK
         Me.CancelButton = Me.ButtonOK
-        Me.ClientSize = New System.Drawing.Size(300, 112)
+        Me.ClientSize = New System.Drawing.Size(380, 112)
         Me.Controls.Add(Me.LabelProgramm)
         Me.Controls.Add(Me.LabelStatus)
         Me.Controls.Add(Me.ButtonOK)

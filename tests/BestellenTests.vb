@@ -47,14 +47,17 @@ Public Class BestellenTests
     Public Sub Info_zeigt_Version_und_Shareware()
         Dim f As FormMain = Neu()
         Dim texte As String = Nothing
+        Dim passt As Boolean
         Auf(Sub()
                 Antworte(Of FormInfo)(Sub(d)
                                           texte = d.LabelProgramm.Text & " / " & d.LabelStatus.Text
+                                          passt = d.LabelProgramm.PreferredSize.Width <= d.LabelProgramm.Width
                                           d.ButtonOK.PerformClick()
                                       End Sub)
                 f.InfoToolStripMenuItem.PerformClick()
             End Sub)
         Assert.Equal("SYDENOR-Business Card  Version 11.00 / Shareware", texte)
+        Assert.True(passt, "Die Zeile mit Name und Version passt nicht in ihr Feld")
     End Sub
 
 End Class
