@@ -94,6 +94,7 @@ Partial Public Class FormMain
         ' gradient continuous when just part of the panel repaints.
         Dim brush As New Drawing2D.LinearGradientBrush(rect, Color.FromArgb(250, 220, 100), Color.FromArgb(250, 190, 0), Drawing2D.LinearGradientMode.Vertical)
         e.Graphics.FillRectangle(brush, e.ClipRectangle)
+        brush.Dispose()
 
         ' In Pixeln Rechnen
         e.Graphics.PageUnit = GraphicsUnit.Pixel
@@ -162,6 +163,7 @@ Partial Public Class FormMain
         rect.Height = PanelMusterSchnitt.Height
         Dim brush As New Drawing2D.LinearGradientBrush(rect, Color.FromArgb(250, 220, 100), Color.FromArgb(250, 190, 0), Drawing2D.LinearGradientMode.Vertical)
         e.Graphics.FillRectangle(brush, e.ClipRectangle)
+        brush.Dispose()
 
         ' In Pixeln Rechnen
         e.Graphics.PageUnit = GraphicsUnit.Pixel

@@ -90,6 +90,7 @@ Partial Public Class FormMain
         ' about 3.78.
         prg.mmX = grafik.DpiX / 25.4F
         prg.mmY = grafik.DpiY / 25.4F
+        grafik.Dispose()
 
         ' Trackbars positionieren
         TrackBarHelligkeit.Value = My.Settings.MusterHelligkeit * 10
