@@ -62,7 +62,7 @@ Partial Public Class FormMain
             Dim binWriter As BinaryWriter
             Dim fs As FileStream
             Try
-                fs = New FileStream(SaveFileDialog1.FileName, FileMode.OpenOrCreate, FileAccess.Write)
+                fs = New FileStream(SaveFileDialog1.FileName, FileMode.Create, FileAccess.Write)
                 binWriter = New BinaryWriter(fs)
 
                 ' Fields are written in a fixed order with no tags or lengths, so the loader must
@@ -161,6 +161,7 @@ Partial Public Class FormMain
                 fs.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                If fs IsNot Nothing Then fs.Close()
             End Try
 
         End If
@@ -334,6 +335,7 @@ Partial Public Class FormMain
 
             Catch ex3 As Exception
                 MessageBox.Show(ex3.Message)
+                If fs IsNot Nothing Then fs.Close()
             End Try
             ' The redraw also runs after a failed load, because settings read before the failure
             ' have already been applied.
@@ -387,11 +389,12 @@ Partial Public Class FormMain
                         PanelMusterBild.Refresh()
                         prg.createVisitenkarte()
                     Catch exfehler As Exception
-                        MessageBox.Show(exfehler.Message)
                         ' If the small image can't be opened as a bitmap, the array is shrunk
-                        ' again so the failed index is not left without a pattern. The files stay
-                        ' on disk.
+                        ' again and the error goes on to the outer Catch like a failed download:
+                        ' the loop stops, so no later pattern leaves this index empty, and the
+                        ' pair is deleted so a retry fetches it again.
                         ReDim Preserve prg.Muster(i - 1)
+                        Throw
                     End Try
                 End If
             Next i
