@@ -231,10 +231,7 @@ Partial Public Class FormMain
                     My.Settings.FontKleinPositionY += (e.Y - y_merken) / prg.Zoom / prg.mmY
 
                 Case 3
-                    Dim abstand As Decimal = e.X - x_merken
-                    abstand = abstand / prg.Zoom
-                    abstand = abstand / prg.mmX
-                    My.Settings.BildPositionX += abstand
+                    My.Settings.BildPositionX += (e.X - x_merken) / prg.Zoom / prg.mmX
                     My.Settings.BildPositionY += (e.Y - y_merken) / prg.Zoom / prg.mmY
 
 

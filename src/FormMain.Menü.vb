@@ -173,7 +173,7 @@ Partial Public Class FormMain
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Dim binReader As BinaryReader
             Dim fs As FileStream
-            Dim file As String
+            Dim thisVersion As String
             Try
 
                 ' A file shorter than the base block makes a read throw, which the outer Catch
@@ -263,8 +263,8 @@ Partial Public Class FormMain
                 Try
                     ' The version string comes right after Zusatz. If it is longer than 3
                     ' characters, the extended block follows it.
-                    file = binReader.ReadString
-                    If Len(file) > 3 Then
+                    thisVersion = binReader.ReadString
+                    If Len(thisVersion) > 3 Then
                         My.Settings.HintergrundFile = binReader.ReadString
                         thisARGB = binReader.ReadInt32
                         My.Settings.HintergrundFarbüberlauf = Color.FromArgb(thisARGB)
@@ -305,7 +305,7 @@ Partial Public Class FormMain
                         My.Settings.Sonstiges6 = binReader.ReadString
                         ' The pattern color shift is only present when the version string starts
                         ' with "3". Otherwise the current setting is kept.
-                        If Strings.Left(file, 1) = 3 Then My.Settings.MusterFarbverschiebung = binReader.ReadInt32
+                        If Strings.Left(thisVersion, 1) = 3 Then My.Settings.MusterFarbverschiebung = binReader.ReadInt32
                     Else
                         ' Files without the extended block get fixed defaults for the layout
                         ' switches. Fields not listed here keep whatever the current design had.
@@ -367,7 +367,6 @@ Partial Public Class FormMain
         Dim i As Integer
         Try
 
-            Dim pfad = prg.PfadMuster & "SF_MusterKlein"
             ' Patterns whose small image already exists are skipped, so a retry after an aborted
             ' run only fetches what is still missing.
             For i = 1 To My.Settings.MusterMax
@@ -425,7 +424,7 @@ Partial Public Class FormMain
 
     Private Sub LernvideoAnsehenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LernvideoAnsehenToolStripMenuItem.Click
         ' An existing Video.wmv is taken as complete and played without being downloaded again.
-        If File.Exists((My.Application.Info.DirectoryPath & "\Video.wmv")) Then
+        If File.Exists(My.Application.Info.DirectoryPath & "\Video.wmv") Then
             Try
                 Process.Start(My.Application.Info.DirectoryPath & "\Video.wmv")
             Catch
@@ -439,7 +438,7 @@ Partial Public Class FormMain
                     MessageBox.Show(ex.Message, "Fehler beim Download", MessageBoxButtons.OK)
                     ' A partly downloaded video is removed so the existence check above doesn't
                     ' treat it as complete next time.
-                    If File.Exists((My.Application.Info.DirectoryPath & "\Video.wmv")) Then File.Delete(My.Application.Info.DirectoryPath & "\Video.wmv")
+                    If File.Exists(My.Application.Info.DirectoryPath & "\Video.wmv") Then File.Delete(My.Application.Info.DirectoryPath & "\Video.wmv")
                 End Try
             End If
         End If

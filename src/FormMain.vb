@@ -1,7 +1,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    '----------------------------------- Init -----------------------------------
 #Region "Init"
 
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -1040,7 +1039,5 @@ Partial Public Class FormMain
     End Sub
 
 #End Region
-
-    '----------------------------------- Init -----------------------------------
 
 End Class
