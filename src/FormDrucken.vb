@@ -30,7 +30,10 @@ Public Class FormDrucken
     Private Sub ButtonDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDrucken.Click
         übernehmen()
         prg.vorschau = False
+        ' Vorschau und Druckdialog lassen (unter Mono) ihren PrintController im Dokument: der Druck und die nächste Vorschau beginnen mit einem eigenen
+        PrintDocument1.PrintController = New Printing.StandardPrintController
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.Print()
+        PrintDocument1.PrintController = New Printing.StandardPrintController
     End Sub
 
     Private Sub ButtonSchließen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSchließen.Click

@@ -74,25 +74,65 @@ Public Class DruckTests
         Assert.True(Punkt(Seite(), 12.5, 9).GetBrightness() > 0.95)
     End Sub
 
+    ' Die PDFs, die der PDF-Drucker bisher geschrieben hat; wartet bis zu sekunden, bis es mehr als vorher sind
+    Private Function PDFs(Optional ByVal vorher As Integer = 0, Optional ByVal sekunden As Integer = 0) As Integer
+        Dim ordner As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i As Integer = 0 To sekunden * 2
+            If i > 0 Then Thread.Sleep(500)
+            PDFs = If(Directory.Exists(ordner), Directory.GetFiles(ordner, "*.pdf").Length, 0)
+            If PDFs > vorher Then Exit For
+        Next
+    End Function
+
+    ' Im Druckdialog Drucken und im Dialog des Druckers OK
+    Private Sub Drucke(ByVal d As FormDrucken)
+        Antworte(Function(x) TypeOf x IsNot FormDrucken AndAlso x.AcceptButton IsNot Nothing, Sub(x) x.AcceptButton.PerformClick())
+        d.ButtonDrucken.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub Drucken_schreibt_ein_PDF()
         Dim f As FormMain = Neu()
-        Dim ordner As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim vorher As Integer = If(Directory.Exists(ordner), Directory.GetFiles(ordner, "*.pdf").Length, 0)
+        Dim vorher As Integer = PDFs()
         Auf(Sub()
                 Antworte(Of FormDrucken)(Sub(d)
-                                             Antworte(Function(x) TypeOf x IsNot FormDrucken AndAlso x.AcceptButton IsNot Nothing, Sub(x) x.AcceptButton.PerformClick())
-                                             d.ButtonDrucken.PerformClick()
+                                             Drucke(d)
                                              Assert.False(prg.vorschau)
                                              d.ButtonSchließen.PerformClick()
                                          End Sub)
                 f.ButtonDrucken.PerformClick()
             End Sub)
-        For i As Integer = 1 To 60
-            If Directory.Exists(ordner) AndAlso Directory.GetFiles(ordner, "*.pdf").Length > vorher Then Exit For
-            Thread.Sleep(500)
-        Next
-        Assert.True(Directory.GetFiles(ordner, "*.pdf").Length > vorher)
+        Assert.True(PDFs(vorher, 30) > vorher)
+    End Sub
+
+    ' Vorschau (Hauptfenster), Druck, Vorschau (Druckdialog) in einem Lauf: ein Druck ein PDF, keine Vorschau druckt
+    <Fact>
+    Public Sub Vorschau_und_Druck_in_beliebiger_Reihenfolge()
+        Dim f As FormMain = Neu()
+        Dim vorher As Integer = PDFs()
+        Dim schließe As Action(Of PrintPreviewDialog) = Sub(v)
+                                                           v.PrintPreviewControl.Refresh()
+                                                           v.Close()
+                                                       End Sub
+        Auf(Sub()
+                Antworte(schließe)
+                f.ButtonVorschau.PerformClick()
+                Antworte(Of FormDrucken)(Sub(d)
+                                             Drucke(d)
+                                             d.ButtonSchließen.PerformClick()
+                                         End Sub)
+                f.ButtonDrucken.PerformClick()
+            End Sub)
+        Assert.Equal(vorher + 1, PDFs(vorher, 30))
+        Auf(Sub()
+                Antworte(Of FormDrucken)(Sub(d)
+                                             Antworte(schließe)
+                                             d.ButtonVorschau.PerformClick()
+                                             d.ButtonSchließen.PerformClick()
+                                         End Sub)
+                f.ButtonDrucken.PerformClick()
+            End Sub)
+        Assert.Equal(vorher + 1, PDFs(vorher + 1, 10))
     End Sub
 
 End Class
