@@ -17,6 +17,9 @@ Friend Module Oberfläche
     ' Das laufende Hauptfenster; startet das Programm, wenn es (noch) nicht läuft
     Public Function Start() As FormMain
         If ui Is Nothing OrElse Not ui.IsAlive Then
+            ' Monos Dateidialog öffnet im zuletzt benutzten Ordner, gibt es den nicht mehr, im
+            ' Desktop-Ordner; fehlt auch der, lehnt er jeden eingetragenen Dateinamen ab
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
             haupt = Nothing
             Dim bereit As New ManualResetEvent(False)
             ui = New Thread(Sub()
